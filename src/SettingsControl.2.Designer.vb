@@ -1,0 +1,60 @@
+Partial Class SettingsControl
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblSettings As System.Windows.Forms.Label
+    Friend WithEvents cbSettings As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAccessories As System.Windows.Forms.Label
+    Friend WithEvents cbAccessories As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCO2r As System.Windows.Forms.Label
+    Friend WithEvents lblH2Or As System.Windows.Forms.Label
+    Friend WithEvents lblLightSource As System.Windows.Forms.Label
+    Friend WithEvents cbLightSource As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTpSensor As System.Windows.Forms.Label
+    Friend WithEvents cbTpSensor As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFlow As System.Windows.Forms.Label
+    Friend WithEvents tbAnFlow As System.Windows.Forms.TextBox
+    Friend WithEvents lblLeafArea As System.Windows.Forms.Label
+    Friend WithEvents tbLeafArea As System.Windows.Forms.TextBox
+    Friend WithEvents lblBR As System.Windows.Forms.Label
+    Friend WithEvents tbBoundResistance As System.Windows.Forms.TextBox
+    Friend WithEvents lblPCStomata As System.Windows.Forms.Label
+    Friend WithEvents tbStomata As System.Windows.Forms.TextBox
+    Friend WithEvents lblZeroMode As System.Windows.Forms.Label
+    Friend WithEvents cbZeroMode As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTpSetUnits As System.Windows.Forms.Label
+    Friend WithEvents tbSetTemp As System.Windows.Forms.TextBox
+    Friend WithEvents lblLightIntensityUnits As System.Windows.Forms.Label
+    Friend WithEvents tbLightIntensityOption As System.Windows.Forms.TextBox
+    Friend WithEvents lblCO2rUnits As System.Windows.Forms.Label
+    Friend WithEvents tbCO2rOption As System.Windows.Forms.TextBox
+    Friend WithEvents lblH2OrUnits As System.Windows.Forms.Label
+    Friend WithEvents tbH2OrOption As System.Windows.Forms.TextBox
+    Friend WithEvents cbCO2rMode As System.Windows.Forms.ComboBox
+    Friend WithEvents cbH2OrMode As System.Windows.Forms.ComboBox
+    Friend WithEvents lblColorPC As System.Windows.Forms.Label
+    Friend WithEvents tbRedPc As System.Windows.Forms.TextBox
+    Friend WithEvents lblGPc As System.Windows.Forms.Label
+    Friend WithEvents tbGreenPc As System.Windows.Forms.TextBox
+    Friend WithEvents lblBPc As System.Windows.Forms.Label
+    Friend WithEvents tbBluePc As System.Windows.Forms.TextBox
+    Friend WithEvents tbWhitePc As System.Windows.Forms.TextBox
+    Friend WithEvents lblWPc As System.Windows.Forms.Label
+    Friend WithEvents lblRPc As System.Windows.Forms.Label
+    Friend WithEvents lblLeafAreaUnits As System.Windows.Forms.Label
+    Friend WithEvents lblStomataUnits As System.Windows.Forms.Label
+    Friend WithEvents lblBLUnits As System.Windows.Forms.Label
+    Friend WithEvents lblAFlowUnits As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblSetTp As System.Windows.Forms.Label
+    Friend WithEvents tcSettings As System.Windows.Forms.TabControl
+    Friend WithEvents tpPlc As System.Windows.Forms.TabPage
+    Friend WithEvents tpProbes As System.Windows.Forms.TabPage
+    Friend WithEvents tpClosed As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tpAOnly As System.Windows.Forms.TabPage
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cbZeroModeAO As System.Windows.Forms.ComboBox
+    Friend WithEvents cbCO2rModeAO As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAFowUnitsAO As System.Windows.Forms.Label
+
+End Class
