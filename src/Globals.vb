@@ -217,6 +217,15 @@ Module Globals 'contains global objects
         e_Scripts
     End Enum
 
+    ''' <summary>
+    ''' Values follow the order of cbTerminalCfm's items: "None", "FoP", "Fv/Fm".
+    ''' </summary>
+    Public Enum ECfmTerminalCalc
+        eNone
+        eLast
+        eTerminalCfm
+    End Enum
+
 #End Region
 
 #Region " App Constants"

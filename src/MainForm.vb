@@ -116,6 +116,10 @@ Public Class MainForm
         gMainForm = Me
 
         Me.Text = "CIRAS-3 PC Utility"
+        ' Windows keeps the MDI client behind the other controls; Mono leaves it in front, where it
+        ' would hide the editor panel.
+        SplitContainer1.SendToBack()
+        SplitContainer1.BringToFront()
         InitTemplateFolders()
     End Sub
 
@@ -393,10 +397,9 @@ Public Class MainForm
 
                         If result = Windows.Forms.DialogResult.Yes Then
 
-                            ' WriteSettingFile takes no path and writes to the loaded file.
-                            ' Success is judged only by the Boolean it returns; there is no Try
-                            ' here.
-                            If gSettingsControl.Settings.WriteSettingFile() Then
+                            ' Writes back to the loaded file. Success is judged only by the
+                            ' Boolean it returns; there is no Try here.
+                            If gSettingsControl.Settings.WriteSettingsFile(gSettingsControl.Settings.SettingsFilePath) Then
                                 MessageBox.Show("File " + szFile + " saved OK.")
                             Else
                                 MessageBox.Show("Error saving file.", "CIRAS-3", MessageBoxButtons.OK, MessageBoxIcon.Error)

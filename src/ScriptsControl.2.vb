@@ -676,7 +676,7 @@ Partial Public Class ScriptsControl
         Return errorList
     End Function
 
-    Private Sub tbTotalLevels_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbTotalLevels_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbTotalLevels.GotFocus
         ' When the user tabs to this, it makes sense to let them overwrite the value right away
         tbTotalLevels.SelectAll()
     End Sub

@@ -13,7 +13,7 @@ Partial Public Class ScriptsControl
 
 #Region "Methods"
 
-    Private Sub tbTotalLevels_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbTotalLevels_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbTotalLevels.Validated
         ' In ramp mode the level count is derived from the ramp time, so a typed count is not
         ' applied.
         If RampCheckBox.Checked = False Then
@@ -461,7 +461,7 @@ Partial Public Class ScriptsControl
 
     End Sub ' SetupControlsFromDT
 
-    Private Sub cbDescription_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbDescription_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbDescription.SelectedIndexChanged
         Dim sScriptName As String = CType(cbDescription.SelectedItem, String)
         Dim sPath As String = m_nvcScripts.Get(sScriptName)
         mScriptData.GetDS().Clear()
@@ -478,11 +478,11 @@ Partial Public Class ScriptsControl
         Modified = False
     End Sub ' cbDescription_SelectedIndexChanged
 
-    Private Sub tbCurrentLevel_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbCurrentLevel_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCurrentLevel.GotFocus
         tbCurrentLevel.SelectAll()
     End Sub ' tbCurrentLevel_GotFocus
 
-    Private Sub tbCurrentLevel_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbCurrentLevel_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCurrentLevel.TextChanged
         Dim iLevel As Int32 = 1
         If mLoading = False Then
             Try
@@ -517,13 +517,22 @@ Partial Public Class ScriptsControl
 
     Private Sub tb_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
                                                 tbLTminus.GotFocus, tbLTplus.GotFocus, _
-                                                tbPARminus.GotFocus, tbPARplus.GotFocus
+                                                tbPARminus.GotFocus, tbPARplus.GotFocus, _
+                                                tbDarkPeriod.GotFocus, tbTerminalDarkPeriod.GotFocus, _
+                                                tbModLightGain.GotFocus, tbModLightLevel.GotFocus, _
+                                                tbSatPulseDuration.GotFocus, tbSatPulseIntensity.GotFocus, _
+                                                tbMultiDuration.GotFocus, tbStep1Intensity.GotFocus, _
+                                                tbStep2Intensity.GotFocus, tbStep3Intensity.GotFocus, _
+                                                tbStep4Intensity.GotFocus, tbStep5Intensity.GotFocus
 
         Dim tb As TextBox = CType(sender, TextBox)
         tb.SelectAll()
     End Sub ' tb_GotFocus
 
-    Private Sub Simple_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Simple_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+                                                tbRecsPerLevel.TextChanged, tbRecordInterval.TextChanged, _
+                                                tbCO2.TextChanged, tbH2O.TextChanged, tbLeafTemp.TextChanged, tbPAR.TextChanged, _
+                                                tbRed.TextChanged, tbGreen.TextChanged, tbBlue.TextChanged, tbWhite.TextChanged
         Dim tb As TextBox = CType(sender, TextBox)
         Dim index As Int32 = 0
         Dim iTempval As Int32
@@ -538,6 +547,14 @@ Partial Public Class ScriptsControl
                     index = 2
                 ElseIf tb Is tbRecordInterval Then
                     index = 3
+                ElseIf tb Is tbCO2 Then
+                    index = 4
+                ElseIf tb Is tbH2O Then
+                    index = 5
+                ElseIf tb Is tbLeafTemp Then
+                    index = 6
+                ElseIf tb Is tbPAR Then
+                    index = 7
                 ElseIf tb Is tbRed Then
                     sTempval = MergeColor(0, iTempval)
                     index = 8
@@ -588,7 +605,7 @@ Partial Public Class ScriptsControl
         Return sCurrent
     End Function ' MergeColor
 
-    Private Sub tbACCInterval_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbACCInterval_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbACCInterval.TextChanged
         Dim dt As DataTable = Nothing
         If mLoading = False Then
             Try
@@ -610,6 +627,76 @@ Partial Public Class ScriptsControl
             Modified = True
         End If
     End Sub ' ACCInterval_TextChanged
+
+    ''' <summary>
+    ''' The increase/decrease boxes are not used; they stay disabled as the designer creates them.
+    ''' </summary>
+    Private Sub DisableIncDecControls()
+        tbCO2plus.Enabled = False
+        tbCO2minus.Enabled = False
+        tbH2Oplus.Enabled = False
+        tbH2Ominus.Enabled = False
+        tbLTplus.Enabled = False
+        tbLTminus.Enabled = False
+        tbPARplus.Enabled = False
+        tbPARminus.Enabled = False
+    End Sub ' DisableIncDecControls
+
+    ''' <summary>
+    ''' Ramp mode shows the ramp controls in place of the CO2 and H2O increase/decrease boxes, which
+    ''' sit at the same places, and lists only the RAMP scripts; the other mode does the reverse and
+    ''' lists the rest. The first script of the new list is then shown.
+    ''' </summary>
+    Private Sub RampCheckBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RampCheckBox.Click
+        For Each c As Control In New Control() {tbCO2Stop, lblCO2Stop, Label15, tbRampTime, lblStopSize, Label14, CalculateBtn, tbSlope, Label16, Label17}
+            c.Visible = RampCheckBox.Checked
+        Next
+        For Each c As Control In New Control() {Label1, tbCO2plus, Label2, tbCO2minus, Label4, tbH2Oplus, Label3, tbH2Ominus}
+            c.Visible = Not RampCheckBox.Checked
+        Next
+        SetupRspComboFromFiles()
+        If cbDescription.Items.Count > 0 Then
+            cbDescription.SelectedIndex = 0
+        End If
+    End Sub ' RampCheckBox_Click
+
+    ''' <summary>
+    ''' A new stop value or ramp time needs the levels rebuilt, which Update Levels does.
+    ''' </summary>
+    Private Sub RampSetting_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCO2Stop.TextChanged, tbRampTime.TextChanged
+        If mLoading = False Then
+            CalculateBtn.Enabled = True
+        End If
+    End Sub ' RampSetting_TextChanged
+
+    Private Sub CalculateBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalculateBtn.Click
+        DoTotalLevels_Ramp()
+        SetupControlsFromDT()
+    End Sub ' CalculateBtn_Click
+
+    ''' <summary>
+    ''' The CFM values reach the CFM table when the script is validated for saving
+    ''' (ScriptsCfmFormValidated); an edit here only marks the script modified. The dark period
+    ''' boxes are enabled only for "Fv/Fm", as SetupControlsFromDT does.
+    ''' </summary>
+    Private Sub Cfm_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+                                                cbInitialCfm.SelectedIndexChanged, cbRepeatedCfm.SelectedIndexChanged, _
+                                                cbTerminalCfm.SelectedIndexChanged, _
+                                                chkbxCfmRaw.CheckedChanged, chkbxPhotosynth.CheckedChanged, _
+                                                tbDarkPeriod.TextChanged, tbTerminalDarkPeriod.TextChanged, _
+                                                tbModLightGain.TextChanged, tbModLightLevel.TextChanged, _
+                                                tbSatPulseDuration.TextChanged, tbSatPulseIntensity.TextChanged, _
+                                                tbMultiDuration.TextChanged, tbStep1Intensity.TextChanged, _
+                                                tbStep2Intensity.TextChanged, tbStep3Intensity.TextChanged, _
+                                                tbStep4Intensity.TextChanged, tbStep5Intensity.TextChanged, _
+                                                tbLTminus.TextChanged, tbLTplus.TextChanged, _
+                                                tbPARminus.TextChanged, tbPARplus.TextChanged, tbPARminus.Validated
+        tbDarkPeriod.Enabled = cbInitialCfm.SelectedItem = "Fv/Fm"
+        tbTerminalDarkPeriod.Enabled = cbTerminalCfm.SelectedItem = "Fv/Fm"
+        If mLoading = False Then
+            Modified = True
+        End If
+    End Sub ' Cfm_Changed
 
 #End Region ' Methods
 

@@ -52,6 +52,7 @@ Partial Class SettingsControl
     Friend WithEvents tpClosed As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents tpAOnly As System.Windows.Forms.TabPage
+    Friend WithEvents tpAOnly2T As System.Windows.Forms.TabPage
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents cbZeroModeAO As System.Windows.Forms.ComboBox
     Friend WithEvents cbCO2rModeAO As System.Windows.Forms.ComboBox

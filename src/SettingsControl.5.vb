@@ -322,6 +322,17 @@ Partial Public Class SettingsControl
         SettingsModified()
     End Sub
 
+    Private Sub tbCuvFlow_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbCuvFlow.TextChanged
+        If mProgramEditting Then Exit Sub
+
+        Try
+            mSettings.FlowRateCuvette = Double.Parse(tbCuvFlow.Text)
+        Catch ex As Exception
+            'Do Nothing
+        End Try
+        SettingsModified()
+    End Sub
+
     ''' <summary>
     ''' The text is parsed before the mode is checked, so unparseable text leaves the settings
     ''' unmarked. LED and CFM-3 share LEDValue. Any mode other than those and User stores nothing
@@ -589,9 +600,9 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            ' Step boxes 1 to 5 map to LEDevelIntensity indexes 0 to 4. Only whole numbers are
+            ' Step boxes 1 to 5 map to CfmMultiPulseIntensity indexes 0 to 4. Only whole numbers are
             ' accepted.
-            mSettings.LEDevelIntensity(0) = Integer.Parse(tbStep1Intensity.Text)
+            mSettings.CfmMultiPulseIntensity(0) = Integer.Parse(tbStep1Intensity.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -601,7 +612,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            mSettings.LEDevelIntensity(1) = Integer.Parse(tbStep2Intensity.Text)
+            mSettings.CfmMultiPulseIntensity(1) = Integer.Parse(tbStep2Intensity.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -611,7 +622,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            mSettings.LEDevelIntensity(2) = Integer.Parse(tbStep3Intensity.Text)
+            mSettings.CfmMultiPulseIntensity(2) = Integer.Parse(tbStep3Intensity.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -621,7 +632,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            mSettings.LEDevelIntensity(3) = Integer.Parse(tbStep4Intensity.Text)
+            mSettings.CfmMultiPulseIntensity(3) = Integer.Parse(tbStep4Intensity.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -631,7 +642,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            mSettings.LEDevelIntensity(4) = Integer.Parse(tbStep5Intensity.Text)
+            mSettings.CfmMultiPulseIntensity(4) = Integer.Parse(tbStep5Intensity.Text)
             SettingsModified()
         Catch ex As Exception
         End Try

@@ -53,6 +53,7 @@ Partial Public Class SettingsControl
         Me.lblAFlowUnits = New System.Windows.Forms.Label
         Me.tcSettings = New System.Windows.Forms.TabControl
         Me.tpAOnly = New System.Windows.Forms.TabPage
+        Me.tpAOnly2T = New System.Windows.Forms.TabPage
         Me.cbCO2rModeAO = New System.Windows.Forms.ComboBox
         Me.lblAFowUnitsAO = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
