@@ -49,7 +49,10 @@ Public Class CirasLcsSettings
     Public SettingsFilePath As String = ""
     Public Modified As Boolean
 
-    Public mZeroModeOptions As New List(Of String)(New String() {"Automatic", "Auto zero, stored Diff Bal", "Manual"})
+    ''' <summary>
+    ''' Filled by SettingsControl when it loads.
+    ''' </summary>
+    Public mZeroModeOptions As List(Of String)
     Public mCO2RefModeOptions As New List(Of String)(New String() {"Exact reference air", "Approximate reference air", "Fixed analysis air", "Ambient (remove chemicals)"})
     Public mH2ORefModeOptions As New List(Of String)(New String() {"Fixed % of reference", "Fixed reference mb", "Constant VPD"})
     Public mTpSensorOptions As New List(Of String)(New String() {"Energy Balance", "Thermistor", "IR Thermometry"})
