@@ -284,7 +284,7 @@ Public Class CirasLcsSettings
                 CheckRange(errors, LEDGreenValue, 0, 100, "Green must be between 0 and 100")
                 CheckRange(errors, LEDBlueValue, 0, 100, "Blue must be between 0 and 100")
                 CheckRange(errors, LEDWhiteValue, 0, 100, "White must be between 0 and 100")
-                If errors.Count = count AndAlso LEDRedValue + LEDGreenValue + LEDBlueValue + LEDWhiteValue <> 100 Then
+                If errors.Count = count AndAlso Math.Round(LEDRedValue + LEDGreenValue + LEDBlueValue + LEDWhiteValue, 6) <> 100 Then
                     errors.Add("Sum of red, green, blue and white must be exactly 100%")
                 End If
             Case "User"
@@ -292,7 +292,9 @@ Public Class CirasLcsSettings
             Case "Halogen"
                 CheckRange(errors, HalogenValue, 0, 2500, "Intensity must be between 0 and 2500")
         End Select
-        If ProbeType = 5 OrElse ProbeType = 7 OrElse ProbeType = 8 Then
+        ' Only where the editor offers the set temperature: leaf or cuvette control, or PLC3WP.
+        If (ProbeType = 5 OrElse ProbeType = 7 OrElse ProbeType = 8) AndAlso (TpControlMode = "Leaf temperature" OrElse _
+            TpControlMode = "Cuvette temperature" OrElse AccessoryId = EAccId.ePLC3WP) Then
             CheckRange(errors, SetTpValue, 0, 45, "Leaf temperature must be between 0 and 45")
         End If
         CheckRange(errors, LeafArea, 0, 50, "Leaf area must be between 0 and 50")

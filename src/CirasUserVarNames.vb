@@ -432,7 +432,7 @@ Public Class CirasVarE
         Id = 17
         LongName = "E [transpiration]"
         ShortName = "E"
-        Units = "umol m-2 s-1"
+        Units = "mmol m-2 s-1"
         DecimalPlaces = 1
         XmlName = "E"
     End Sub

@@ -28,8 +28,9 @@ Module LogFile
         Dim timeStr As String
         Dim writeStr As String
 
-        ' Calculate a delta time (ms) since the program started (in ms).
-        Dim relTime As Integer = Environment.TickCount - gStartTickCount
+        ' Calculate a delta time (ms) since the program started (in ms). Taken in Long and kept to
+        ' 32 bits, so it stays right when the tick counter wraps to negative values.
+        Dim relTime As Long = (Environment.TickCount - CLng(gStartTickCount)) And &HFFFFFFFFL
 
         Static weWentSouth As Boolean = False
 

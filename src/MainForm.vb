@@ -541,10 +541,10 @@ Public Class MainForm
                 bStarted = True
             Else
                 Dim s As String = My.Computer.Info.OSVersion
-                ' Only the first character of the version string is parsed, so "6.1.7601" gives 6.
+                ' The major version is parsed, so "6.1.7601" gives 6 and "10.0.19045" gives 10.
                 ' Above 5, the display program is still started after the cable reminder. At 5 or
                 ' below, it is not started.
-                Dim s1 As String = s.Substring(0, 1)
+                Dim s1 As String = s.Split("."c)(0)
                 LogFile.DebugLogWriteLine("OS version= " + s, Globals.ETrace.eVerbose)
 
                 If Integer.Parse(s1) > 5 Then

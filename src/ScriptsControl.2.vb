@@ -230,11 +230,11 @@ Partial Public Class ScriptsControl
 
         ' Validate/add the Modulation Light gain
         Try
-            ' Text that will not parse becomes 0. Here that value is in range, so bad text is
-            ' stored as a gain of 0 with no error, and the same applies to single pulse intensity.
+            ' Text that will not parse becomes -1, below the range, so it is reported rather than
+            ' stored as a gain of 0; the same applies to single pulse intensity.
             inte = System.Int32.Parse(tbModLightGain.Text)
         Catch ex As Exception
-            inte = 0
+            inte = -1
         End Try
 
         If inte < 0 OrElse inte > 99 Then
@@ -277,7 +277,7 @@ Partial Public Class ScriptsControl
         Try
             inte = System.Int32.Parse(tbSatPulseIntensity.Text)
         Catch ex As Exception
-            inte = 0
+            inte = -1
         End Try
 
         If inte < 0 OrElse inte > 10000 Then
@@ -428,11 +428,11 @@ Partial Public Class ScriptsControl
             'go through row wise to validate every cell for every level of data
             ' Validate everything but color in this row (all numeric, 0<=x, but varying upper limits
             'Recording time (index=1), minimum=1. No upper limit.
-            intLevel = CStr(MyRow(0)) 'saved for error messages later
+            intLevel = MyRow(0).ToString() 'saved for error messages later
             fNoErrors = False
 
             inte = 1
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 ' Written as Not (>= 1) so that a parsed NaN is also rejected, since NaN fails
@@ -456,7 +456,7 @@ Partial Public Class ScriptsControl
 
             'Logging time (index=2), minimum=1. No upper limit
             inte = 2
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If Not (flt >= 1) Then
@@ -476,7 +476,7 @@ Partial Public Class ScriptsControl
 
             'Intervals time (index=3), minimum=1. No upper limit
             inte = 3
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If Not (flt >= 1) Then
@@ -496,7 +496,7 @@ Partial Public Class ScriptsControl
 
             'TAR (index=4), upper limit is 2000, 0<=x<=2000
             inte = 4
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 2000 Then
@@ -516,7 +516,7 @@ Partial Public Class ScriptsControl
 
             'Soil humidity (index=5), upper limit is 100, 0<=x<=100
             inte = 5
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 100 Then
@@ -536,7 +536,7 @@ Partial Public Class ScriptsControl
 
             'Soil Temp (index=6), upper limit is 49, 0<=x<=49
             inte = 6
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 49 Then
@@ -556,7 +556,7 @@ Partial Public Class ScriptsControl
 
             'PAR (index=7), upper limit is 2500, 0<=x<=2500
             inte = 7
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 2500 Then
@@ -576,7 +576,7 @@ Partial Public Class ScriptsControl
 
             'color (index=8)
             inte = 8
-            s = CStr(MyRow(inte))
+            s = MyRow(inte).ToString()
             ' Parse each color field
             Dim aryColorPercent(3) As Double ' R,G,B,W
             ' Splitting on "-" means a negative percentage adds an extra part, so it fails as a
@@ -660,7 +660,9 @@ Partial Public Class ScriptsControl
                     flt = aryColorPercent(0) + aryColorPercent(1) + aryColorPercent(2) + aryColorPercent(3)
                     ' The sum is checked only after all four parts have parsed. It is checked even
                     ' when a single part is out of range, so one bad value can add two messages.
-                    If flt <> 100 Then
+                    ' Rounded first, so fractional shares that add up to 100 are not rejected for
+                    ' the binary rounding of their sum.
+                    If Math.Round(flt, 6) <> 100 Then
                         fNoErrors = True
                         strErrorDetails = "Sum of colors must equal 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText

@@ -26,8 +26,10 @@ Partial Public Class ScriptsControl
         Dim newLevels As Int32 = 1
         Try
             newLevels = Int32.Parse(tbTotalLevels.Text)
+            If newLevels < 1 Then Throw New FormatException()
         Catch ex As Exception
-            ' On unparsable input the box is restored to the current count and nothing changes.
+            ' On unparsable input or a count below 1 the box is restored to the current count and
+            ' nothing changes.
             newLevels = TotalLevels
             tbTotalLevels.Text = CType(newLevels, String)
         End Try
@@ -90,6 +92,7 @@ Partial Public Class ScriptsControl
             ' 1.6) + 1 = 76 levels, and level 76 reaches 400 + 75 * 8 = 1000 ppm. A zero ramp time
             ' gives a single level and a non-finite slope.
             newLevels = Math.Round(iSeconds / 1.6, 0) + 1 'Add one for the end of ramp level
+            If newLevels < 1 Then Throw New FormatException()
             If iStopPpm - iStartPpm < 0 Then
                 upDir = False
             Else
@@ -102,8 +105,10 @@ Partial Public Class ScriptsControl
             tbTotalLevels.Text = newLevels.ToString
 
         Catch ex As Exception
+            ' A value that will not parse, or a negative ramp time, leaves the levels as they are.
             newLevels = TotalLevels
             tbTotalLevels.Text = CType(newLevels, String)
+            Exit Sub
         End Try
 
 
@@ -115,9 +120,9 @@ Partial Public Class ScriptsControl
             Dim sLevel As String = ""
 
             Dim iIndex As Int32 = newLevels - 1
-            ' In this branch the time for later levels comes from row 1 and the other settings
-            ' from row 0, so the table needs at least two rows.
-            Dim sTime As String = CType(dt.Rows(1).Item(1), String)
+            ' In this branch the time for later levels comes from row 1 (row 0 when it is the only
+            ' one) and the other settings from row 0.
+            Dim sTime As String = CType(dt.Rows(Math.Min(1, TotalLevels - 1)).Item(1), String)
             Dim sTime0 As String = CType(dt.Rows(0).Item(1), String)
             Dim sRecsPerLevel As String = CType(dt.Rows(0).Item(2), String)
             Dim sRecordInterval As String = CType(dt.Rows(0).Item(3), String)

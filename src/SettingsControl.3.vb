@@ -316,11 +316,12 @@ Partial Public Class SettingsControl
                 End If
                 'for the UI select the current mode from the available options
                 cbLightSource.SelectedItem = mSettings.LightSourceMode
-                'if there was no item selected then select the first one 
+                'if there was no item selected then select the first one and take it as the mode
                 'if that fails set the current mode to '' as a last resort
                 If cbLightSource.SelectedIndex = -1 Then
                     Try
                         cbLightSource.SelectedIndex = 0
+                        mSettings.LightSourceMode = cbLightSource.SelectedItem
 
                     Catch ex As Exception
                         cbLightSource.SelectedIndex = -1

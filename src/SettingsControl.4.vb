@@ -475,20 +475,19 @@ SkipCO2rValidate:
                         mSettings.LEDWhiteValue = tempVal
                     End If
                 End If
-                ' The sum is compared with <> on Doubles, so only an exact total passes. 40 + 30 +
-                ' 20 + 10 is accepted, but fractional shares whose binary sum misses 100 by a
-                ' rounding step are rejected. The check reads the values just stored, so it runs
-                ' only after all four boxes have passed.
-                If valid AndAlso mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue <> 100 Then
+                ' The sum is rounded before it is compared, so fractional shares whose binary sum
+                ' misses 100 by a rounding step are accepted. The check reads the values just
+                ' stored, so it runs only after all four boxes have passed.
+                If valid AndAlso Math.Round(mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue, 6) <> 100 Then
                     Dim message As String = "Sum of red, green, blue and white must be exactly 100%"
                     MessageBox.Show(message, "CIRAS-3")
                     tbRedPc.Focus()
                     valid = False
                 End If
             End If
-            ' The set temperature is required for probe types 5, 7 and 8, whatever TpControlMode
-            ' is selected.
-            If mSettings.ProbeType = 5 OrElse mSettings.ProbeType = 7 OrElse mSettings.ProbeType = 8 Then
+            ' The set temperature is required for probe types 5, 7 and 8 when its box is enabled;
+            ' for other control modes the box is blank and disabled.
+            If (mSettings.ProbeType = 5 OrElse mSettings.ProbeType = 7 OrElse mSettings.ProbeType = 8) AndAlso tbSetTemp.Enabled Then
                 If valid Then
                     Try
                         tempVal = Double.Parse(tbSetTemp.Text)

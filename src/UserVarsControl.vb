@@ -811,6 +811,7 @@ Public Class UserVarsControl
     Private Sub tbG1XMin_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1XMin.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(0).XMin = tbG1XMin.Text
+            mG1Data.XMin = tbG1XMin.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub
@@ -818,6 +819,7 @@ Public Class UserVarsControl
     Private Sub tbG1XMax_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1XMax.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(0).XMax = tbG1XMax.Text
+            mG1Data.XMax = tbG1XMax.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub
@@ -853,6 +855,7 @@ Public Class UserVarsControl
     Private Sub tbG2XMin_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2XMin.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(1).XMin = tbG2XMin.Text
+            mG2Data.XMin = tbG2XMin.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub
@@ -860,6 +863,7 @@ Public Class UserVarsControl
     Private Sub tbG2XMax_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2XMax.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(1).XMax = tbG2XMax.Text
+            mG2Data.XMax = tbG2XMax.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub
@@ -895,6 +899,7 @@ Public Class UserVarsControl
     Private Sub tbG3XMin_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3XMin.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(2).XMin = tbG3XMin.Text
+            mG3Data.XMin = tbG3XMin.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub
@@ -902,6 +907,7 @@ Public Class UserVarsControl
     Private Sub tbG3XMax_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3XMax.TextChanged
         If (Not mEditting) Then
             gSettingsControl.Settings.mUserVarGD(2).XMax = tbG3XMax.Text
+            mG3Data.XMax = tbG3XMax.Text
             gSettingsControl.SettingsModified()
         End If
     End Sub

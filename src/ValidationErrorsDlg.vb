@@ -6,9 +6,10 @@ Public Class ValidationErrorsDlg
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim fnt As New Font("Arial", 12)
-        Dim strWhatToPrint As String = tbErrors.Text
-        e.Graphics.DrawString(strWhatToPrint, fnt, Brushes.Black, 0, 0)
+        Using fnt As New Font("Arial", 12)
+            Dim strWhatToPrint As String = tbErrors.Text
+            e.Graphics.DrawString(strWhatToPrint, fnt, Brushes.Black, 0, 0)
+        End Using
         ' Only one page is produced; any error text below the page bottom is not printed.
         e.HasMorePages = False
     End Sub

@@ -44,6 +44,14 @@ Public Class ScriptsTests
             Assert.Equal("9", Cell(editor, 9, 0))
             Assert.Equal("40", Cell(editor, 9, 6))
             Assert.Equal("Script file: T heating - Modified", p.Form.Text)
+
+            ' A count below 1 is refused like text that will not parse.
+            editor.tbTotalLevels.Focus()
+            editor.tbTotalLevels.Text = "0"
+            editor.tbCO2.Focus()
+            Application.DoEvents()
+            Assert.Equal(9, editor.mScriptData.GetDataDT().Rows.Count)
+            Assert.Equal("9", editor.tbTotalLevels.Text)
         End Using
     End Sub
 
@@ -103,6 +111,21 @@ Public Class ScriptsTests
             Assert.Equal("400", Cell(editor, 1, 4))
             Assert.Equal("1000", Cell(editor, 76, 4))
             Assert.Equal("300", editor.tbSlope.Text)
+
+            ' A ramp time that will not parse, or is negative, leaves the levels as they are.
+            For Each bad As String In {"x", "-1"}
+                editor.tbRampTime.Text = bad
+                editor.CalculateBtn.PerformClick()
+                Assert.Equal(76, editor.mScriptData.GetDataDT().Rows.Count)
+                Assert.Equal("1000", Cell(editor, 76, 4))
+            Next
+
+            ' A zero ramp time gives one level, and so does a second update of that one level.
+            editor.tbRampTime.Text = "0"
+            editor.CalculateBtn.PerformClick()
+            editor.CalculateBtn.PerformClick()
+            Assert.Equal(1, editor.mScriptData.GetDataDT().Rows.Count)
+            Assert.Equal("400", Cell(editor, 1, 4))
         End Using
     End Sub
 
@@ -114,11 +137,13 @@ Public Class ScriptsTests
             dt.Rows(1)(2) = "0"
             dt.Rows(2)(8) = "50-50-10-0"
             dt.Rows(3)(8) = "50-50"
+            dt.Rows(4)(4) = DBNull.Value
             editor.tbTerminalDarkPeriod.Text = ""
             Assert.Equal(New String() {
                 "Problem on level=2, column=Records, Number must be >=1",
                 "Problem on level=3, column=RGBW, Sum of colors must equal 100",
                 "Problem on level=4, column=RGBW, Incorrect format, use 0-0-0-0",
+                "Problem on level=5, column=CO2, Number must be between 0 and 2000",
                 "Concluding dark period must be between 1 and 9999 minutes."}, editor.ValidateScript().ToArray())
         End Using
     End Sub

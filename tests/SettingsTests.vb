@@ -72,6 +72,9 @@ Public Class SettingsTests
             gGraphsControl.cbG1Y.SelectedIndex = CInt(EVars.e_CO2a)
             gGraphsControl.cbG1X.SelectedIndex = CInt(EVars.e_TpLeaf)
             gGraphsControl.tbG1XMax.Text = "35"
+            ' Another X quantity keeps the typed limit in the box.
+            gGraphsControl.cbG1X.SelectedIndex = CInt(EVars.e_TpCuv)
+            Assert.Equal("35", gGraphsControl.tbG1XMax.Text)
 
             Dim saved As String = Path.Combine(gDefaultSettingsFolder, "PLC3.xml")
             Assert.True(editor.Settings.WriteSettingsFile(saved))
@@ -79,9 +82,23 @@ Public Class SettingsTests
             Assert.True(back.ReadSettingsFile(saved))
             Assert.Equal(CInt(EVars.e_A), back.mUserVarNI(0))
             Assert.Equal(CInt(EVars.e_CO2a), back.mUserVarGD(0).YIndex)
-            Assert.Equal(CInt(EVars.e_TpLeaf), back.mUserVarGD(0).XIndex)
+            Assert.Equal(CInt(EVars.e_TpCuv), back.mUserVarGD(0).XIndex)
             Assert.Equal("35", back.mUserVarGD(0).XMax)
             Assert.Equal("Auto", back.mUserVarGD(1).YMax)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LightModeTheHeadDoesNotOfferBecomesTheFirstOffered()
+        Using p As New StartedProgram
+            gDefaultSettingsFolder = StartedProgram.TemplateCopies("Settings", "PLC3")
+            Dim file As String = Path.Combine(gDefaultSettingsFolder, "PLC3.xml")
+            IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace("<LightSourceMode>LED<", "<LightSourceMode>CFM-3<"))
+            gSettingsControl = New SettingsControl()
+            p.ShowEditor(gSettingsControl)
+            Assert.Equal("Ambient", gSettingsControl.cbLightSource.SelectedItem)
+            Assert.Equal("Ambient", gSettingsControl.Settings.LightSourceMode)
+            Assert.False(gSettingsControl.tbLightIntensityOption.Enabled)
         End Using
     End Sub
 
@@ -108,6 +125,14 @@ Public Class SettingsTests
         s.LightSourceMode = "User"
         s.UserPARValue = 3000
         Assert.Equal(New String() {"Intensity must be between 0 and 2500"}, s.ValidateSettings().ToArray())
+
+        ' A probe's set temperature is checked only where the control mode takes one.
+        s.ProbeType = 5
+        s.SetTpValue = 50
+        Assert.Equal(New String() {"Intensity must be between 0 and 2500", "Leaf temperature must be between 0 and 45"}, s.ValidateSettings().ToArray())
+        s.TpControlMode = "User"
+        Assert.Equal(New String() {"Intensity must be between 0 and 2500"}, s.ValidateSettings().ToArray())
+        s.ProbeType = 0
 
         ' The analyzer alone checks only the reference and the analyzer flow.
         s.AccessoryId = CirasLcsSettings.EAccId.eAO

@@ -5,11 +5,17 @@ Public Class StartTests
             Assert.Equal("CIRAS-3 PC Utility", p.Form.Text)
             Assert.False(p.Form.tsmiSave.Enabled)
             Assert.False(p.Form.tsmiSaveAs.Enabled)
+            ' Started 2^31 ms ago: the tick counter has changed sign since.
+            gStartTickCount = Environment.TickCount Xor Integer.MinValue
+            DebugLogWriteLineTS("after the wrap")
+            gStartTickCount = Environment.TickCount
             Dim log As String
             Using r As New StreamReader(New FileStream(Path.Combine(gAppPath, "debuglog.txt"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 log = r.ReadToEnd()
             End Using
             Assert.Contains("***** starting CIRAS3_PC_Utility version 2.00", log)
+            Dim wrapped As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(log, "\((\d+)\)  after the wrap")
+            Assert.True(wrapped.Success AndAlso Long.Parse(wrapped.Groups(1).Value) >= 2147483648L, log)
         End Using
     End Sub
 
