@@ -127,21 +127,21 @@ Public Class MainForm
         DebugLogWriteLineTS("***** exiting CIRAS3_PC_Utility version 2.00", ETrace.eNone)
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiAbout.Click
+    Private Sub tsmiAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiAbout.Click
         Dim about As AboutBox1
 
         about = New AboutBox1
         about.ShowDialog()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiExit.Click
+    Private Sub tsmiExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiExit.Click
         Me.Close()
     End Sub
 
     Public Sub QueStatus(ByVal aMsg As String, ByVal aLevel As Integer)
     End Sub
 
-    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiContents.Click
+    Private Sub tsmiContents_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiContents.Click
         Help.ShowHelp(Me, "HelpTest.chm", HelpNavigator.Topic, "Welcome.htm")
     End Sub
 

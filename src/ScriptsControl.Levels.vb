@@ -75,7 +75,7 @@ Partial Public Class ScriptsControl
         Dim newLevels As Double = 1
         Dim iStartPpm As Int32 = 1
         Dim iStopPpm As Int32 = 1
-        Dim iSeconds As Double = 1
+        Dim dSeconds As Double = 1
         Dim upDir As Boolean = True ' true for increment, false for decrement
         Dim dSlope As Double = 1.0
         Dim dSlopePerMinute As Double = 1.0
@@ -84,14 +84,14 @@ Partial Public Class ScriptsControl
             iStartPpm = Int32.Parse(tbCO2.Text)
             iStopPpm = Int32.Parse(tbCO2Stop.Text)
 
-            iSeconds = Double.Parse(tbRampTime.Text) * 60.0 'Convert Ramp Time to Seconds
+            dSeconds = Double.Parse(tbRampTime.Text) * 60.0 'Convert Ramp Time to Seconds
             ' dSlope is the CO2 change per level, since levels are 1.6 s apart. For example, 400
             ' to 1000 ppm over 2 minutes gives 600 * 1.6 / 120 = 8 ppm per level.
-            dSlope = Math.Abs((iStopPpm - iStartPpm) * 1.6 / iSeconds) 'PS/sec
+            dSlope = Math.Abs((iStopPpm - iStartPpm) * 1.6 / dSeconds) 'PS/sec
             ' Levels are 1.6 s apart plus one closing level. A 2 minute ramp gives Round(120 /
             ' 1.6) + 1 = 76 levels, and level 76 reaches 400 + 75 * 8 = 1000 ppm. A zero ramp time
             ' gives a single level and a non-finite slope.
-            newLevels = Math.Round(iSeconds / 1.6, 0) + 1 'Add one for the end of ramp level
+            newLevels = Math.Round(dSeconds / 1.6, 0) + 1 'Add one for the end of ramp level
             If newLevels < 1 Then Throw New FormatException()
             If iStopPpm - iStartPpm < 0 Then
                 upDir = False
@@ -203,7 +203,7 @@ Partial Public Class ScriptsControl
     Private Sub SetupControlsFromDT()
         Dim dt As DataTable = mScriptData.GetDataDT
         Dim sTime As String = CType(dt.Rows(0).Item(1), String)
-        Dim iSeconds As Double = 1.0
+        Dim dSeconds As Double = 1.0
 
         DisableIncDecControls()
 
@@ -259,10 +259,10 @@ Partial Public Class ScriptsControl
                 End With
             Next
         Else
-            iSeconds = Double.Parse(tbRampTime.Text) * 60.0
-            tbSlope.Text = CStr(Math.Round(Math.Abs((CType(tbCO2Stop.Text, Double) - CType(tbCO2.Text, Double)) * 1.6 / iSeconds) * 60.0 / 1.6, 2))
+            dSeconds = Double.Parse(tbRampTime.Text) * 60.0
+            tbSlope.Text = CStr(Math.Round(Math.Abs((CType(tbCO2Stop.Text, Double) - CType(tbCO2.Text, Double)) * 1.6 / dSeconds) * 60.0 / 1.6, 2))
             ' A ramp's total is the first level's time plus the whole ramp in seconds.
-            dTotalDuration = CType(sTime, Double) + iSeconds
+            dTotalDuration = CType(sTime, Double) + dSeconds
         End If
 
         ' Display total time

@@ -51,7 +51,7 @@ Partial Public Class ScriptsControl
     ' Methods
     '-----------------------------------------------------------------------
 
-    Private Sub RCEDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ScriptsControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The flag is set for the whole setup and cleared only at the end, so that handlers can
         ' tell setup changes from user edits.
         mLoading = True
@@ -406,11 +406,11 @@ Partial Public Class ScriptsControl
 
         ' Set when the current check fails, and reset to False after its message is added, so that
         ' one cell's failure does not carry into the next check.
-        Dim fNoErrors As Boolean = False 'flag set to true if Error on specified data
+        Dim fError As Boolean = False 'flag set to true if Error on specified data
         ' This holds the level id from column 0 of each row and is used only in error messages.
-        Dim intLevel As String = "1"
+        Dim strLevel As String = "1"
         Dim strColumnName As String = "rec time"
-        Dim strErrorLoc As String = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+        Dim strErrorLoc As String = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
         Dim strErrorDetails As String = "Number must be >=1"
 
         Dim errorList As New List(Of String)
@@ -428,8 +428,8 @@ Partial Public Class ScriptsControl
             'go through row wise to validate every cell for every level of data
             ' Validate everything but color in this row (all numeric, 0<=x, but varying upper limits
             'Recording time (index=1), minimum=1. No upper limit.
-            intLevel = MyRow(0).ToString() 'saved for error messages later
-            fNoErrors = False
+            strLevel = MyRow(0).ToString() 'saved for error messages later
+            fError = False
 
             inte = 1
             s = MyRow(inte).ToString()
@@ -438,19 +438,19 @@ Partial Public Class ScriptsControl
                 ' Written as Not (>= 1) so that a parsed NaN is also rejected, since NaN fails
                 ' every comparison.
                 If Not (flt >= 1) Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be >=1"
                     ' This needs a table style named "CIRAS3ScriptLevelData" on the grid, or the
                     ' header lookup fails while an error is being reported.
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -460,17 +460,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If Not (flt >= 1) Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be >=1"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -480,17 +480,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If Not (flt >= 1) Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be >=1"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -500,17 +500,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 2000 Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be between 0 and 2000"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -520,17 +520,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 100 Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be between 0 and 100"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -540,17 +540,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 49 Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be between 0 and 49"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -560,17 +560,17 @@ Partial Public Class ScriptsControl
             Try
                 flt = Double.Parse(s)
                 If flt < 0 OrElse flt > 2500 Then
-                    fNoErrors = True
+                    fError = True
                 End If
             Catch ex As Exception
-                fNoErrors = True
+                fError = True
             Finally
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Number must be between 0 and 2500"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             End Try
 
@@ -585,13 +585,13 @@ Partial Public Class ScriptsControl
             Dim aryStringPercent As String() = s.Split("-"c)
             ' A color must have exactly four parts: red, green, blue and white.
             If aryStringPercent.GetLength(0) <> 4 Then
-                fNoErrors = True
-                If fNoErrors Then
+                fError = True
+                If fError Then
                     strErrorDetails = "Incorrect format, use 0-0-0-0"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 End If
             Else
                 For index As Int32 = 0 To 3
@@ -601,58 +601,58 @@ Partial Public Class ScriptsControl
                         ' Any part that will not parse sets the flag, and only one "needs to be a
                         ' number" message is added for the whole cell. The range and sum checks
                         ' are then skipped.
-                        fNoErrors = True
+                        fError = True
                     End Try
                 Next index
 
-                If fNoErrors Then
+                If fError Then
                     strErrorDetails = "Color % needs to be a number"
                     strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                    strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                    strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                     errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                    fNoErrors = False
+                    fError = False
                 Else
                     '--------------------------------
                     ' Min = 0, Max = 100 (Red)
                     If aryColorPercent(0) < 0 OrElse aryColorPercent(0) > 100 Then
-                        fNoErrors = True
+                        fError = True
                         strErrorDetails = "Red must be between 0 and 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                        strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                        strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                         errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                        fNoErrors = False
+                        fError = False
                     End If
 
                     ' Green
                     If aryColorPercent(1) < 0 OrElse aryColorPercent(1) > 100 Then
-                        fNoErrors = True
+                        fError = True
                         strErrorDetails = "Green must be between 0 and 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                        strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                        strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                         errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                        fNoErrors = False
+                        fError = False
                     End If
 
                     '--------------------------------
                     ' Blue
                     If aryColorPercent(2) < 0 OrElse aryColorPercent(2) > 100 Then
-                        fNoErrors = True
+                        fError = True
                         strErrorDetails = "Blue must be between 0 and 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                        strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                        strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                         errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                        fNoErrors = False
+                        fError = False
                     End If
 
                     '--------------------------------
                     ' White
                     If aryColorPercent(3) < 0 OrElse aryColorPercent(3) > 100 Then
-                        fNoErrors = True
+                        fError = True
                         strErrorDetails = "White must be between 0 and 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                        strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                        strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                         errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                        fNoErrors = False
+                        fError = False
                     End If
 
                     '--------------------------------
@@ -663,12 +663,12 @@ Partial Public Class ScriptsControl
                     ' Rounded first, so fractional shares that add up to 100 are not rejected for
                     ' the binary rounding of their sum.
                     If Math.Round(flt, 6) <> 100 Then
-                        fNoErrors = True
+                        fError = True
                         strErrorDetails = "Sum of colors must equal 100"
                         strColumnName = Me.dgLevels.TableStyles.Item("CIRAS3ScriptLevelData").GridColumnStyles(inte).HeaderText
-                        strErrorLoc = String.Format("Problem on level={0}, column={1}", intLevel, strColumnName)
+                        strErrorLoc = String.Format("Problem on level={0}, column={1}", strLevel, strColumnName)
                         errorList.Add(strErrorLoc & ", " & strErrorDetails)
-                        fNoErrors = False
+                        fError = False
                     End If
                 End If
             End If

@@ -133,7 +133,7 @@ Partial Public Class SettingsControl
     ''' Double.Parse follows the current culture, so the decimal separator it expects depends on the
     ''' regional settings. An empty or unparseable box keeps the previous value. SettingsModified
     ''' sits outside the Try, so the settings are marked modified even then. The same holds through
-    ''' tbFlow_TextChanged.
+    ''' tbAnFlow_TextChanged.
     ''' </summary>
     Private Sub tbChamberVolume_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbChamberVolume.TextChanged
         If mProgramEditting Then Exit Sub
@@ -260,7 +260,7 @@ Partial Public Class SettingsControl
     ''' tbAnFlowAO and tbAnFlow both write FlowRateAnalyser, so whichever box was edited last sets
     ''' the value.
     ''' </summary>
-    Private Sub tbFlowAO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbAnFlowAO.TextChanged
+    Private Sub tbAnFlowAO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbAnFlowAO.TextChanged
         If mProgramEditting Then Exit Sub
 
         Try
@@ -309,9 +309,9 @@ Partial Public Class SettingsControl
     End Sub
 
     ''' <summary>
-    ''' Writes the same field as tbFlowAO_TextChanged.
+    ''' Writes the same field as tbAnFlowAO_TextChanged.
     ''' </summary>
-    Private Sub tbFlow_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbAnFlow.TextChanged
+    Private Sub tbAnFlow_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbAnFlow.TextChanged
         If mProgramEditting Then Exit Sub
 
         Try
@@ -424,7 +424,7 @@ Partial Public Class SettingsControl
         End Try
     End Sub
 
-    Private Sub tbBR_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBoundResistance.TextChanged
+    Private Sub tbBoundResistance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBoundResistance.TextChanged
         If mProgramEditting Then Exit Sub
 
         Try

@@ -611,7 +611,7 @@ SkipCO2rValidate:
         tbCO2rOption.SelectAll()
     End Sub
 
-    Private Sub tbH2OOption_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbH2OrOption.GotFocus
+    Private Sub tbH2OrOption_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbH2OrOption.GotFocus
         tbH2OrOption.SelectAll()
     End Sub
 
@@ -619,7 +619,7 @@ SkipCO2rValidate:
         tbLeafArea.SelectAll()
     End Sub
 
-    Private Sub tbBR_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbBoundResistance.GotFocus
+    Private Sub tbBoundResistance_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbBoundResistance.GotFocus
         tbBoundResistance.SelectAll()
     End Sub
 
@@ -647,11 +647,11 @@ SkipCO2rValidate:
         tbWhitePc.SelectAll()
     End Sub
 
-    Private Sub tbLeafTpOption_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbSetTemp.GotFocus
+    Private Sub tbSetTemp_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbSetTemp.GotFocus
         tbSetTemp.SelectAll()
     End Sub
 
-    Private Sub tbFlow_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAnFlow.GotFocus
+    Private Sub tbAnFlow_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAnFlow.GotFocus
         tbAnFlow.SelectAll()
     End Sub
 #End Region
@@ -664,7 +664,7 @@ SkipCO2rValidate:
         gMainForm.Text = "Settings file: " & setFile & " - Modified"
     End Sub
 
-#Region "Lights outs."
+#Region " Unit Radio Buttons "
 
     Private Sub rbFCO2zero_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbFCO2zero.CheckedChanged
         ' CheckedChanged fires both for the button being cleared and for the one being set. The

@@ -43,7 +43,7 @@ Partial Public Class SettingsControl
     ''' Fills the accessory and zero-mode lists and loads the default settings folder into the
     ''' controls, then leaves the settings unmodified with focus on the settings list.
     ''' </summary>
-    Private Sub GSettingsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SettingsControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Fresh lists on each load, so nothing collected earlier carries over.
         mSetInfoList = New ArrayList
         mPlcInfoList = New ArrayList

@@ -11,14 +11,14 @@ Partial Public Class SettingsControl
     ''' </summary>
     Public Sub SetupControls(ByVal aUseFile As Boolean)
         Dim bReadResult As Boolean = False
-        Dim bDescription As String = ""
+        Dim sDescription As String = ""
         mProgramEditting = True
 
         '*****Setup the combobox with the list of settings files from the Settings folder******
         If aUseFile Then
             Dim filename As String
             Dim fd As DescFileInfo
-            Dim temp As Integer = 0
+            Dim index As Integer = 0
             mSetInfoList.Clear()
             ' The same file list is reused for the accessory scan, so both lists come from one
             ' directory read. A missing SetupFolder throws here, outside the per-file Try.
@@ -27,7 +27,7 @@ Partial Public Class SettingsControl
                 bReadResult = False
                 ' Settings files are described by their file name, so this only has to be
                 ' non-empty to pass the shared check below.
-                bDescription = "unexpected"
+                sDescription = "unexpected"
                 Try
                     Using ofile As XmlReader = XmlReader.Create(filename)
                         'Read down the file checking for valid elements
@@ -39,7 +39,7 @@ Partial Public Class SettingsControl
                     End Using
 
                     'Sees if it matches then adds it to the list
-                    If bReadResult AndAlso bDescription <> "" Then
+                    If bReadResult AndAlso sDescription <> "" Then
                         fd = New DescFileInfo
                         fd.Location = filename
                         fd.Description = IO.Path.GetFileNameWithoutExtension(filename)
@@ -63,7 +63,7 @@ Partial Public Class SettingsControl
 
 
             Dim tf As String
-            Dim temp2 As DescFileInfo
+            Dim fdEntry As DescFileInfo
             Dim msgstr As String
 
             '*****Does some error checking to see if settings is nothing*****
@@ -85,17 +85,17 @@ Partial Public Class SettingsControl
                 MessageBox.Show(msgstr, "CIRAS-3 ERROR")
             Else
                 '******Modifies settings if comparing strings to see if they are equal*****
-                For temp = 0 To mSetInfoList.Count - 1
-                    temp2 = CType(mSetInfoList.Item(temp), DescFileInfo)
+                For index = 0 To mSetInfoList.Count - 1
+                    fdEntry = CType(mSetInfoList.Item(index), DescFileInfo)
 
                     ' This is a plain string comparison of full paths. A stored path spelled
                     ' differently from what GetFiles returns selects nothing and leaves
                     ' Description as it was.
-                    If temp2.Location = mSettings.SettingsFilePath Then
+                    If fdEntry.Location = mSettings.SettingsFilePath Then
                         ' cbSettings was filled from mSetInfoList in the same sorted order, so an
                         ' index in one is the same file in the other.
-                        cbSettings.SelectedIndex = temp
-                        mSettings.Description = CType(mSetInfoList.Item(temp), DescFileInfo).Description
+                        cbSettings.SelectedIndex = index
+                        mSettings.Description = CType(mSetInfoList.Item(index), DescFileInfo).Description
                     End If
                 Next
             End If
@@ -113,7 +113,7 @@ Partial Public Class SettingsControl
 
             For Each filename In Files
                 bReadResult = False
-                bDescription = ""
+                sDescription = ""
                 Try
                     Using ofile As XmlReader = XmlReader.Create(filename)
                         'Read down the file checking for valid elements
@@ -128,15 +128,15 @@ Partial Public Class SettingsControl
                         ' the point where FileDescription would be found.
                         Using ofile2 As XmlReader = XmlReader.Create(filename)
                             If ofile2.ReadToDescendant("FileDescription") Then
-                                bDescription = ofile2.ReadElementString
+                                sDescription = ofile2.ReadElementString
                             End If
                         End Using
                     End If
                     'Sees if it matches then adds it to the list
-                    If bDescription <> "" Then
+                    If sDescription <> "" Then
                         fd = New DescFileInfo
                         fd.Location = filename
-                        fd.Description = bDescription
+                        fd.Description = sDescription
 
                         mPlcInfoList.Add(fd)
                     End If
@@ -149,8 +149,8 @@ Partial Public Class SettingsControl
 
             '*****Must create a temperary descfileinfo object in order to access the name variable************
             Dim fd2 As DescFileInfo
-            For Each temp2 In mPlcInfoList
-                fd2 = CType(temp2, DescFileInfo)
+            For Each fdEntry In mPlcInfoList
+                fd2 = CType(fdEntry, DescFileInfo)
             Next
         End If
 

@@ -14,7 +14,7 @@ Public Class USBDlg
     Public VolumeName As String
     Public DeviceID As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub USBDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The watcher starts before the first listing, so a drive plugged in between the two steps
         ' still triggers a refresh.
         StartDetection()
@@ -33,7 +33,7 @@ Public Class USBDlg
 
     End Sub
 
-    Private Sub Form3_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub USBDlg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Stopping here keeps further events from trying to refresh a form that has already
         ' closed.
         m_MediaConnectWatcher.Stop()
@@ -140,9 +140,9 @@ Public Class USBDlg
                     DriveLetter = ""
                     VolumeName = ""
 
-                    Dim amountLevelItem1 = New ListViewItem(DeviceID)
-                    amountLevelItem1.SubItems.Add(ModelName)
-                    lvDrives.Items.Add(amountLevelItem1)
+                    Dim driveItem = New ListViewItem(DeviceID)
+                    driveItem.SubItems.Add(ModelName)
+                    lvDrives.Items.Add(driveItem)
 
                     Continue For
 
@@ -161,11 +161,11 @@ Public Class USBDlg
                         DriveLetter = CStr(moLogicalDisk.GetPropertyValue("Name"))
                         VolumeName = CStr(moLogicalDisk.GetPropertyValue("VolumeName"))
 
-                        Dim amountLevelItem1 = New ListViewItem(DeviceID)
-                        amountLevelItem1.SubItems.Add(ModelName)
-                        amountLevelItem1.SubItems.Add(DriveLetter)
-                        amountLevelItem1.SubItems.Add(VolumeName)
-                        lvDrives.Items.Add(amountLevelItem1)
+                        Dim driveItem = New ListViewItem(DeviceID)
+                        driveItem.SubItems.Add(ModelName)
+                        driveItem.SubItems.Add(DriveLetter)
+                        driveItem.SubItems.Add(VolumeName)
+                        lvDrives.Items.Add(driveItem)
 
                     Next
 

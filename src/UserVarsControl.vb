@@ -48,7 +48,7 @@ Public Class UserVarsControl
     ''' enables the fields that fit each graph's mode. The flag stays True until the last line, so
     ''' none of this counts as a user edit.
     ''' </summary>
-    Private Sub UserVarsDlg_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub UserVarsControl_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         mEditting = True
         ' Assigning a DataSource selects the first item and raises SelectedIndexChanged. The flag
         ' set above keeps that from overwriting the stored choice.
