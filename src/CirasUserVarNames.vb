@@ -24,8 +24,7 @@ Public Class CirasUserVarGraphData
     Public Function Clone() As CirasUserVarGraphData
         ' A memberwise copy is enough here because every field is an Integer or an immutable
         ' String. Changing a property on the copy leaves the source as it was.
-        Dim e As CirasUserVarGraphData = CType(MemberwiseClone(), CirasUserVarGraphData)
-        Return e
+        Return CType(MemberwiseClone(), CirasUserVarGraphData)
     End Function
 
     Public Property YIndex() As Integer

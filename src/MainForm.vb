@@ -38,9 +38,9 @@ Public Class MainForm
     Private Sub MainForm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
         Select Case e.KeyChar
-            ' Allowed keys are backspace (8), "." (46), digits 0 to 9 (48 to 57), space, plus,
-            ' minus and comma. Anything added here becomes typeable in every child editor.
-            Case Chr(8), Chr(46), Chr(48) To Chr(57), " ", "+", "-", ","
+            ' Allowed keys are backspace, ".", digits 0 to 9, space, plus, minus and comma.
+            ' Anything added here becomes typeable in every child editor.
+            Case ControlChars.Back, "."c, "0"c To "9"c, " ", "+", "-", ","
                 e.Handled = False
             Case Else
                 e.Handled = True
@@ -55,7 +55,6 @@ Public Class MainForm
     ''' </summary>
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim nBytesAvailable As Integer
         Dim msg As String
 
         ' get debug file parent directory
@@ -111,7 +110,7 @@ Public Class MainForm
         tsmiSave.Enabled = False
         tsmiSaveAs.Enabled = False
 
-        DebugLogWriteLineTS("***** starting CIRAS3_PC_Utility version 2.00", ETrace.eNone)
+        DebugLogWriteLineTS("***** starting " & gAppName & " version " & gVersionNumber, ETrace.eNone)
         gDebugLogLevel = My.Settings.DebugLogLevel
         gMainForm = Me
 
@@ -124,7 +123,7 @@ Public Class MainForm
     End Sub
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        DebugLogWriteLineTS("***** exiting CIRAS3_PC_Utility version 2.00", ETrace.eNone)
+        DebugLogWriteLineTS("***** exiting " & gAppName & " version " & gVersionNumber, ETrace.eNone)
     End Sub
 
     Private Sub tsmiAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiAbout.Click
@@ -454,8 +453,7 @@ Public Class MainForm
                 ' separate overwrite question here.
                 sfl.OverwritePrompt = True
 
-                ' vbOK has the same value as DialogResult.OK (1).
-                If sfl.ShowDialog() = vbOK Then
+                If sfl.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     szFile = sfl.FileName
                     Try
                         gScriptsControl.mScriptData.GetDS().WriteXml(szFile)
@@ -497,7 +495,7 @@ Public Class MainForm
                 sfd.InitialDirectory = szDir
                 sfd.OverwritePrompt = True
 
-                If sfd.ShowDialog() = vbOK Then
+                If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     szFile = sfd.FileName
                     If gSettingsControl.Settings.WriteSettingsFile(szFile) Then
                         MessageBox.Show("File " + szFile + " saved OK.")
@@ -582,7 +580,7 @@ Public Class MainForm
         If bLaunchApp Then
             If bStarted Then
                 ' start the remote trace application
-                Dim proc As Process = Process.Start(Path.Combine(szPath, "ASRD\ASRDisp.exe"))
+                Process.Start(Path.Combine(szPath, "ASRD\ASRDisp.exe"))
 
             End If
         End If
@@ -624,8 +622,7 @@ Public Class MainForm
             ' Only these named files are copied. Other files in the source folder are ignored, and
             ' a listed file missing from the source is only logged.
             Dim aryFiles() As String = {"AnalyzerOnly.xml", "CPY-4.xml", "PLC3-CFM3.xml", "PLC3.xml", "Probe.xml", "SRC-1.xml"}
-            For Each sz1 As String In aryFiles
-                Dim szFile As String = sz1
+            For Each szFile As String In aryFiles
                 Dim szSource As String = Path.Combine(szSettingsSource, szFile)
                 Dim szDest As String = Path.Combine(szSettingsDest, szFile)
                 If Not File.Exists(szDest) Then ' do not overwrite any existing settings files
@@ -661,8 +658,7 @@ Public Class MainForm
         End If
         If gDefaultScriptsFolder <> szSettingsSource Then
             Dim aryFiles() As String = {"ACi script_C3 plant.xml", "ACi script_C4 plant.xml", "Default_RAMP.xml", "Light script_1.xml", "Light script_C4 plant.xml", "Script_ACi.xml", "T cooling.xml", "T heating.xml"}
-            For Each sz1 As String In aryFiles
-                Dim szFile As String = sz1
+            For Each szFile As String In aryFiles
                 Dim szSource As String = Path.Combine(szSettingsSource, szFile)
                 Dim szDest As String = Path.Combine(szSettingsDest, szFile)
                 If Not File.Exists(szDest) Then ' do not overwrite any existing settings files

@@ -119,7 +119,6 @@ Partial Public Class ScriptsControl
             End If
             Dim sLevel As String = ""
 
-            Dim iIndex As Int32 = newLevels - 1
             ' In this branch the time for later levels comes from row 1 (row 0 when it is the only
             ' one) and the other settings from row 0.
             Dim sTime As String = CType(dt.Rows(Math.Min(1, TotalLevels - 1)).Item(1), String)
@@ -616,10 +615,9 @@ Partial Public Class ScriptsControl
             Try
                 ' set data row value and store in dataset copy
                 dt = mScriptData.GetDataDT
-                Dim iTempval As Integer = Integer.Parse(tbACCInterval.Text)
-                Dim sTempval As String = tbACCInterval.Text
+                Integer.Parse(tbACCInterval.Text)
                 ' Only the current level's time is changed, even in ramp mode.
-                dt.Rows(CurrentLevelId - 1).Item((1)) = sTempval
+                dt.Rows(CurrentLevelId - 1).Item(1) = tbACCInterval.Text
                 If RampCheckBox.Checked = True Then
                     ' The ramp total time depends on row 0's time, so the display is rebuilt.
                     ' SetupControlsFromDT sets mLoading, so its own text updates do not re-enter

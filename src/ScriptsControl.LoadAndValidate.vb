@@ -179,26 +179,26 @@ Partial Public Class ScriptsControl
             inte = 0
         End If
         ' Flags are written as -1 or 0 into columns 0 and 1 of row 0.
-        cfmDT.Rows(0)(0) = CObj(inte)
+        cfmDT.Rows(0)(0) = inte
 
         If chkbxPhotosynth.Checked Then
             inte = -1
         Else
             inte = 0
         End If
-        cfmDT.Rows(0)(1) = CObj(inte)
+        cfmDT.Rows(0)(1) = inte
 
         ' Validate the initial CFM
         s = CStr(cbInitialCfm.SelectedItem)
-        cfmDT.Rows(0)(3) = CObj(s)
+        cfmDT.Rows(0)(3) = s
 
         ' Validate the repeated CFM
         s = CStr(cbRepeatedCfm.SelectedItem)
-        cfmDT.Rows(1)(3) = CObj(s)
+        cfmDT.Rows(1)(3) = s
 
         ' Validate the terminal CFM
         s = CStr(cbTerminalCfm.SelectedItem)
-        cfmDT.Rows(2)(3) = CObj(s)
+        cfmDT.Rows(2)(3) = s
 
 
         ' Validate/add the Dark Period(s)
@@ -214,7 +214,7 @@ Partial Public Class ScriptsControl
         If inte < 1 OrElse inte > 9999 Then
             errorList.Add("Initial dark period must be between 1 and 9999 minutes.")
         Else
-            cfmDT.Rows(0)(4) = CObj(inte)
+            cfmDT.Rows(0)(4) = inte
         End If
         Try
             inte = System.Int32.Parse(tbTerminalDarkPeriod.Text)
@@ -225,7 +225,7 @@ Partial Public Class ScriptsControl
         If inte < 1 OrElse inte > 9999 Then
             errorList.Add("Concluding dark period must be between 1 and 9999 minutes.")
         Else
-            cfmDT.Rows(2)(4) = CObj(inte)
+            cfmDT.Rows(2)(4) = inte
         End If
 
         ' Validate/add the Modulation Light gain
@@ -240,7 +240,7 @@ Partial Public Class ScriptsControl
         If inte < 0 OrElse inte > 99 Then
             errorList.Add("Modulation light gain must be between 0 and 99%.")
         Else
-            cfmDT.Rows(0)(5) = CObj(inte)
+            cfmDT.Rows(0)(5) = inte
         End If
 
         ' Validate/add the Modulation Light level (just want ints in the range 1-4)
@@ -253,7 +253,7 @@ Partial Public Class ScriptsControl
         If inte < 1 OrElse inte > 4 Then
             errorList.Add("Modulation light level must be between 1 and 4.")
         Else
-            cfmDT.Rows(0)(6) = CObj(inte)
+            cfmDT.Rows(0)(6) = inte
         End If
 
         ' Validate/add the Saturation Pulse duration (0.1-2 seconds)
@@ -270,7 +270,7 @@ Partial Public Class ScriptsControl
         If flt < 0.1 OrElse flt > 2 Then
             errorList.Add("Single pulse duration must be between .1 and 2 seconds.")
         Else
-            cfmDT.Rows(0)(7) = CObj(flt)
+            cfmDT.Rows(0)(7) = flt
         End If
 
         ' Validate/add the single Saturation Pulse intensity
@@ -283,7 +283,7 @@ Partial Public Class ScriptsControl
         If inte < 0 OrElse inte > 10000 Then
             errorList.Add("Single pulse intensity must be between 0 and 10000.")
         Else
-            cfmDT.Rows(0)(8) = CObj(inte)
+            cfmDT.Rows(0)(8) = inte
         End If
 
         ' Validate/add the Saturation Pulse multiduration (0.3 - 2 seconds)
@@ -296,7 +296,7 @@ Partial Public Class ScriptsControl
         If flt < 0.3 OrElse flt > 2 Then
             errorList.Add("MultiPulse step duration must be between .3s and 2s.")
         Else
-            cfmDT.Rows(0)(9) = CObj(flt)
+            cfmDT.Rows(0)(9) = flt
         End If
 
         ' Now deal with the step intensities.
@@ -376,18 +376,18 @@ Partial Public Class ScriptsControl
 
         ' Now copy the steps from our queue to the DataTable (pad with zeros at end)
         If QueueIntensity.Count >= 3 Then
-            cfmDT.Rows(0)(10) = CObj(QueueIntensity.Dequeue)
-            cfmDT.Rows(0)(11) = CObj(QueueIntensity.Dequeue)
-            cfmDT.Rows(0)(12) = CObj(QueueIntensity.Dequeue)
+            cfmDT.Rows(0)(10) = QueueIntensity.Dequeue
+            cfmDT.Rows(0)(11) = QueueIntensity.Dequeue
+            cfmDT.Rows(0)(12) = QueueIntensity.Dequeue
             If QueueIntensity.Count > 0 Then
-                cfmDT.Rows(0)(13) = CObj(QueueIntensity.Dequeue)
+                cfmDT.Rows(0)(13) = QueueIntensity.Dequeue
             Else
-                cfmDT.Rows(0)(13) = CObj(0)
+                cfmDT.Rows(0)(13) = 0
             End If
             If QueueIntensity.Count > 0 Then
-                cfmDT.Rows(0)(14) = CObj(QueueIntensity.Dequeue)
+                cfmDT.Rows(0)(14) = QueueIntensity.Dequeue
             Else
-                cfmDT.Rows(0)(14) = CObj(0)
+                cfmDT.Rows(0)(14) = 0
             End If
         Else
             errorList.Add("MultiPulse needs at least three step intensities greater than zero.")

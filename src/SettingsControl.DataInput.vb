@@ -362,8 +362,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbRedPc.Text)
-            mSettings.LEDRedValue = lValue
+            mSettings.LEDRedValue = Double.Parse(tbRedPc.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -373,8 +372,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbGreenPc.Text)
-            mSettings.LEDGreenValue = lValue
+            mSettings.LEDGreenValue = Double.Parse(tbGreenPc.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -384,8 +382,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbBluePc.Text)
-            mSettings.LEDBlueValue = lValue
+            mSettings.LEDBlueValue = Double.Parse(tbBluePc.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -395,8 +392,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbWhitePc.Text)
-            mSettings.LEDWhiteValue = lValue
+            mSettings.LEDWhiteValue = Double.Parse(tbWhitePc.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -406,8 +402,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbSetTemp.Text)
-            mSettings.SetTpValue = lValue
+            mSettings.SetTpValue = Double.Parse(tbSetTemp.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -417,8 +412,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbLeafArea.Text)
-            mSettings.LeafArea = lValue
+            mSettings.LeafArea = Double.Parse(tbLeafArea.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -428,8 +422,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbBoundResistance.Text)
-            mSettings.BoundaryResistance = lValue
+            mSettings.BoundaryResistance = Double.Parse(tbBoundResistance.Text)
             SettingsModified()
         Catch ex As Exception
         End Try
@@ -439,8 +432,7 @@ Partial Public Class SettingsControl
         If mProgramEditting Then Exit Sub
 
         Try
-            Dim lValue As Double = Double.Parse(tbStomata.Text)
-            mSettings.StomataPc = lValue
+            mSettings.StomataPc = Double.Parse(tbStomata.Text)
             SettingsModified()
         Catch ex As Exception
         End Try

@@ -285,8 +285,7 @@ Partial Public Class SettingsControl
                 tempVal = -1
             End Try
             If tempVal < 0 OrElse tempVal > 2000 Then
-                Dim message As String = "CO2 value must be between 0 and 2000"
-                MessageBox.Show(message, "CIRAS-3")
+                MessageBox.Show("CO2 value must be between 0 and 2000", "CIRAS-3")
                 tbCO2rOption.Focus()
                 valid = False
             End If
@@ -303,8 +302,7 @@ SkipCO2rValidate:
                     If tempVal >= 0 AndAlso tempVal <= 100 Then
                         mSettings.H2OFixedFraction = tempVal
                     Else
-                        Dim message As String = "H2O percent must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("H2O percent must be between 0 and 100", "CIRAS-3")
                         tbH2OrOption.Focus()
                         valid = False
                     End If
@@ -312,8 +310,7 @@ SkipCO2rValidate:
                     If tempVal >= 0 AndAlso tempVal <= 50 Then
                         mSettings.H2OFixedMb = tempVal
                     Else
-                        Dim message As String = "H2O reference must be between 0 and 50"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("H2O reference must be between 0 and 50", "CIRAS-3")
                         tbH2OrOption.Focus()
                         valid = False
                     End If
@@ -321,8 +318,7 @@ SkipCO2rValidate:
                     If tempVal >= 0 AndAlso tempVal <= 50 Then
                         mSettings.H2OConstantVPD = tempVal
                     Else
-                        Dim message As String = "VPD must be between 0 and 50"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("VPD must be between 0 and 50", "CIRAS-3")
                         tbH2OrOption.Focus()
                         valid = False
                     End If
@@ -341,8 +337,7 @@ SkipCO2rValidate:
                     If tempVal >= 0 AndAlso tempVal <= 100 Then
                         mSettings.FlowRateAnalyser = tempVal
                     Else
-                        Dim message As String = "Analyzer flow must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Analyzer flow must be between 0 and 100", "CIRAS-3")
                         tbAnFlow.Focus()
                         valid = False
                     End If
@@ -350,8 +345,7 @@ SkipCO2rValidate:
                     If tempVal >= 50 AndAlso tempVal <= 100 Then
                         mSettings.FlowRateAnalyser = tempVal
                     Else
-                        Dim message As String = "Analyzer flow must be between 50 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Analyzer flow must be between 50 and 100", "CIRAS-3")
                         tbAnFlow.Focus()
                         valid = False
                     End If
@@ -370,8 +364,7 @@ SkipCO2rValidate:
                 If tempVal >= 150 AndAlso tempVal <= 500 Then
                     mSettings.FlowRateCuvette = tempVal
                 Else
-                    Dim message As String = "Cuvette flow must be between 150 and 500"
-                    MessageBox.Show(message, "CIRAS-3")
+                    MessageBox.Show("Cuvette flow must be between 150 and 500", "CIRAS-3")
                     tbCuvFlow.Focus()
                     valid = False
                 End If
@@ -389,8 +382,7 @@ SkipCO2rValidate:
                         If tempVal >= 0 AndAlso tempVal <= 2500 Then
                             mSettings.LEDValue = tempVal
                         Else
-                            Dim message As String = "Intensity must be between 0 and 2500"
-                            MessageBox.Show(message, "CIRAS-3")
+                            MessageBox.Show("Intensity must be between 0 and 2500", "CIRAS-3")
                             tbLightIntensityOption.Focus()
                             valid = False
                         End If
@@ -398,8 +390,7 @@ SkipCO2rValidate:
                         If tempVal >= 0 AndAlso tempVal <= 2500 Then
                             mSettings.UserPARValue = tempVal
                         Else
-                            Dim message As String = "Intensity must be between 0 and 2500"
-                            MessageBox.Show(message, "CIRAS-3")
+                            MessageBox.Show("Intensity must be between 0 and 2500", "CIRAS-3")
                             tbLightIntensityOption.Focus()
                             valid = False
                         End If
@@ -407,8 +398,7 @@ SkipCO2rValidate:
                         If tempVal >= 0 AndAlso tempVal <= 2500 Then
                             mSettings.HalogenValue = tempVal
                         Else
-                            Dim message As String = "Intensity must be between 0 and 2500"
-                            MessageBox.Show(message, "CIRAS-3")
+                            MessageBox.Show("Intensity must be between 0 and 2500", "CIRAS-3")
                             tbLightIntensityOption.Focus()
                             valid = False
                         End If
@@ -422,8 +412,7 @@ SkipCO2rValidate:
                         tempVal = -1
                     End Try
                     If tempVal < 0 OrElse tempVal > 100 Then
-                        Dim message As String = "Red must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Red must be between 0 and 100", "CIRAS-3")
                         tbRedPc.Focus()
                         valid = False
                     Else
@@ -437,8 +426,7 @@ SkipCO2rValidate:
                         tempVal = -1
                     End Try
                     If tempVal < 0 OrElse tempVal > 100 Then
-                        Dim message As String = "Green must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Green must be between 0 and 100", "CIRAS-3")
                         tbGreenPc.Focus()
                         valid = False
                     Else
@@ -452,8 +440,7 @@ SkipCO2rValidate:
                         tempVal = -1
                     End Try
                     If tempVal < 0 OrElse tempVal > 100 Then
-                        Dim message As String = "Blue must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Blue must be between 0 and 100", "CIRAS-3")
                         tbBluePc.Focus()
                         valid = False
                     Else
@@ -467,8 +454,7 @@ SkipCO2rValidate:
                         tempVal = -1
                     End Try
                     If tempVal < 0 OrElse tempVal > 100 Then
-                        Dim message As String = "White must be between 0 and 100"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("White must be between 0 and 100", "CIRAS-3")
                         tbWhitePc.Focus()
                         valid = False
                     Else
@@ -479,8 +465,7 @@ SkipCO2rValidate:
                 ' misses 100 by a rounding step are accepted. The check reads the values just
                 ' stored, so it runs only after all four boxes have passed.
                 If valid AndAlso Math.Round(mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue, 6) <> 100 Then
-                    Dim message As String = "Sum of red, green, blue and white must be exactly 100%"
-                    MessageBox.Show(message, "CIRAS-3")
+                    MessageBox.Show("Sum of red, green, blue and white must be exactly 100%", "CIRAS-3")
                     tbRedPc.Focus()
                     valid = False
                 End If
@@ -495,8 +480,7 @@ SkipCO2rValidate:
                         tempVal = -1
                     End Try
                     If tempVal < 0 OrElse tempVal > 45 Then
-                        Dim message As String = "Leaf temperature must be between 0 and 45"
-                        MessageBox.Show(message, "CIRAS-3")
+                        MessageBox.Show("Leaf temperature must be between 0 and 45", "CIRAS-3")
                         tbSetTemp.Focus()
                         valid = False
                     Else
@@ -511,8 +495,7 @@ SkipCO2rValidate:
                     tempVal = -1
                 End Try
                 If tempVal < 0 OrElse tempVal > 50 Then
-                    Dim message As String = "Leaf area must be between 0 and ?"
-                    MessageBox.Show(message, "CIRAS-3")
+                    MessageBox.Show("Leaf area must be between 0 and ?", "CIRAS-3")
                     tbLeafArea.Focus()
                     valid = False
                 Else
@@ -527,8 +510,7 @@ SkipCO2rValidate:
                 End Try
                 ' The range is inclusive, so 0.999 itself is accepted and 1 is not.
                 If tempVal < 0 OrElse tempVal > 0.999 Then
-                    Dim message As String = "Resistance must be between 0 and .999"
-                    MessageBox.Show(message, "CIRAS-3")
+                    MessageBox.Show("Resistance must be between 0 and .999", "CIRAS-3")
                     tbBoundResistance.Focus()
                     valid = False
                 Else
@@ -542,8 +524,7 @@ SkipCO2rValidate:
                     tempVal = -1
                 End Try
                 If tempVal < 0 OrElse tempVal > 100 Then
-                    Dim message As String = "Stomatal percent must be between 0 and 100"
-                    MessageBox.Show(message, "CIRAS-3")
+                    MessageBox.Show("Stomatal percent must be between 0 and 100", "CIRAS-3")
                     tbStomata.Focus()
                     valid = False
                 Else
@@ -558,16 +539,14 @@ SkipCO2rValidate:
     ''' Returns True for every input, so accessories in the 500–599 band accept any entries.
     ''' </summary>
     Private Function ClosedValidated() As Boolean
-        Dim valid As Boolean = True
-        Return valid
+        Return True
     End Function
 
     ''' <summary>
     ''' Returns True for every input, so accessories in the 600–699 band accept any entries.
     ''' </summary>
     Private Function ProbeValidated() As Boolean
-        Dim valid As Boolean = True
-        Return valid
+        Return True
     End Function
 
     'Key handling

@@ -102,9 +102,9 @@ Partial Public Class SettingsControl
             tf = IO.Path.GetFileName(Settings.SettingsFilePath)
             If mSettings.Modified Then
                 ' For example, "Settings file: a.xml - Modified".
-                CType(Globals.gMainForm, Form).Text = "Settings file: " & tf & " - Modified"
+                Globals.gMainForm.Text = "Settings file: " & tf & " - Modified"
             Else
-                CType(Globals.gMainForm, Form).Text = "Settings file: " & tf
+                Globals.gMainForm.Text = "Settings file: " & tf
             End If
 
 

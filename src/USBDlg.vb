@@ -42,7 +42,6 @@ Public Class USBDlg
 
     Private Sub Arrived(ByVal sender As Object, ByVal e As EventArrivedEventArgs) Handles m_MediaConnectWatcher.EventArrived ' <-- event handler for insertion/removal
         Dim tbo As ManagementBaseObject = e.NewEvent
-        Dim mbo As ManagementBaseObject = CType(tbo("TargetInstance"), ManagementBaseObject)
         Dim sClass As String = tbo.ClassPath.ClassName
 
         ' Modification events also match the query; only creation and deletion refresh the list.

@@ -454,28 +454,28 @@ Public Class UserVarsControl
     Private Sub tbG1YMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1YMin.Validated
         Try
             ' The parsed value is not used; the parse only checks the text.
-            Dim nowFloat As Double = Double.Parse(tbG1YMin.Text)
+            Double.Parse(tbG1YMin.Text)
         Catch ex As Exception
             tbG1YMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG1YMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1YMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG1YMax.Text)
+            Double.Parse(tbG1YMax.Text)
         Catch ex As Exception
             tbG1YMax.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG1XMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1XMin.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG1XMin.Text)
+            Double.Parse(tbG1XMin.Text)
         Catch ex As Exception
             tbG1XMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG1XMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1XMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG1XMax.Text)
+            Double.Parse(tbG1XMax.Text)
         Catch ex As Exception
             tbG1XMax.Text = "Auto"
         End Try
@@ -483,28 +483,28 @@ Public Class UserVarsControl
 
     Private Sub tbG2YMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2YMin.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG2YMin.Text)
+            Double.Parse(tbG2YMin.Text)
         Catch ex As Exception
             tbG2YMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG2YMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2YMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG2YMax.Text)
+            Double.Parse(tbG2YMax.Text)
         Catch ex As Exception
             tbG2YMax.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG2XMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2XMin.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG2XMin.Text)
+            Double.Parse(tbG2XMin.Text)
         Catch ex As Exception
             tbG2XMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG2XMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2XMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG2XMax.Text)
+            Double.Parse(tbG2XMax.Text)
         Catch ex As Exception
             tbG2XMax.Text = "Auto"
         End Try
@@ -512,28 +512,28 @@ Public Class UserVarsControl
 
     Private Sub tbG3YMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3YMin.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG3YMin.Text)
+            Double.Parse(tbG3YMin.Text)
         Catch ex As Exception
             tbG3YMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG3YMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3YMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG3YMax.Text)
+            Double.Parse(tbG3YMax.Text)
         Catch ex As Exception
             tbG3YMax.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG3XMin_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3XMin.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG3XMin.Text)
+            Double.Parse(tbG3XMin.Text)
         Catch ex As Exception
             tbG3XMin.Text = "Auto"
         End Try
     End Sub
     Private Sub tbG3XMax_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3XMax.Validated
         Try
-            Dim nowFloat As Double = Double.Parse(tbG3XMax.Text)
+            Double.Parse(tbG3XMax.Text)
         Catch ex As Exception
             tbG3XMax.Text = "Auto"
         End Try
@@ -597,13 +597,12 @@ Public Class UserVarsControl
         FormValidated = True
 
         Dim nowXSpan As Integer = 0
-        Dim nowYFloat As Double = 0
 
         ' Each step runs only while the result is still True, so one bad span stops everything
         ' after it.
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG1YMin.Text)
+                Double.Parse(tbG1YMin.Text)
             Catch ex As Exception
                 tbG1YMin.Text = "Auto"
             End Try
@@ -611,7 +610,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG1YMax.Text)
+                Double.Parse(tbG1YMax.Text)
             Catch ex As Exception
                 tbG1YMax.Text = "Auto"
             End Try
@@ -647,7 +646,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG1XMin.Text)
+                Double.Parse(tbG1XMin.Text)
             Catch ex As Exception
                 tbG1XMin.Text = "Auto"
             End Try
@@ -655,7 +654,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG1XMax.Text)
+                Double.Parse(tbG1XMax.Text)
             Catch ex As Exception
                 tbG1XMax.Text = "Auto"
             End Try
@@ -664,7 +663,7 @@ Public Class UserVarsControl
 
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG2YMin.Text)
+                Double.Parse(tbG2YMin.Text)
             Catch ex As Exception
                 tbG2YMin.Text = "Auto"
             End Try
@@ -672,7 +671,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG2YMax.Text)
+                Double.Parse(tbG2YMax.Text)
             Catch ex As Exception
                 tbG2YMax.Text = "Auto"
             End Try
@@ -699,7 +698,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG2XMin.Text)
+                Double.Parse(tbG2XMin.Text)
             Catch ex As Exception
                 tbG2XMin.Text = "Auto"
             End Try
@@ -707,7 +706,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG2XMax.Text)
+                Double.Parse(tbG2XMax.Text)
             Catch ex As Exception
                 tbG2XMax.Text = "Auto"
             End Try
@@ -716,7 +715,7 @@ Public Class UserVarsControl
 
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG3YMin.Text)
+                Double.Parse(tbG3YMin.Text)
             Catch ex As Exception
                 tbG3YMin.Text = "Auto"
             End Try
@@ -724,7 +723,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG3YMax.Text)
+                Double.Parse(tbG3YMax.Text)
             Catch ex As Exception
                 tbG3YMax.Text = "Auto"
             End Try
@@ -753,7 +752,7 @@ Public Class UserVarsControl
 
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG3XMin.Text)
+                Double.Parse(tbG3XMin.Text)
             Catch ex As Exception
                 tbG3XMin.Text = "Auto"
             End Try
@@ -761,7 +760,7 @@ Public Class UserVarsControl
         End If
         If (FormValidated) Then
             Try
-                Dim nowFloat As Double = Double.Parse(tbG3XMax.Text)
+                Double.Parse(tbG3XMax.Text)
             Catch ex As Exception
                 tbG3XMax.Text = "Auto"
             End Try
@@ -795,10 +794,9 @@ Public Class UserVarsControl
     ''' </summary>
     Private Sub tbG1XSpan_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG1XSpan.TextChanged
         If (Not mEditting) Then
-            Dim nowString As String = tbG1XSpan.Text
             Dim nowX As Integer
             Try
-                nowX = Integer.Parse(nowString)
+                nowX = Integer.Parse(tbG1XSpan.Text)
             Catch ex As Exception
                 ' Text that cannot be parsed, such as an empty box while retyping, stores 2.
                 nowX = 2
@@ -840,10 +838,9 @@ Public Class UserVarsControl
 
     Private Sub tbG2XSpan_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG2XSpan.TextChanged
         If (Not mEditting) Then
-            Dim nowString As String = tbG2XSpan.Text
             Dim nowX As Integer
             Try
-                nowX = Integer.Parse(nowString)
+                nowX = Integer.Parse(tbG2XSpan.Text)
             Catch ex As Exception
                 nowX = 2
             End Try
@@ -884,10 +881,9 @@ Public Class UserVarsControl
 
     Private Sub tbG3XSpan_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbG3XSpan.TextChanged
         If (Not mEditting) Then
-            Dim nowString As String = tbG3XSpan.Text
             Dim nowX As Integer
             Try
-                nowX = Integer.Parse(nowString)
+                nowX = Integer.Parse(tbG3XSpan.Text)
             Catch ex As Exception
                 nowX = 2
             End Try
