@@ -1,16 +1,6 @@
 Partial Public Class ScriptsControl
     Inherits System.Windows.Forms.UserControl
 
-#Region "Member variables"
-#Region "class members"
-#End Region
-#Region "local only members"
-#End Region
-#End Region ' Member variables
-
-#Region "Controls"
-#End Region ' Controls
-
 #Region "Methods"
 
     Private Sub tbTotalLevels_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbTotalLevels.Validated

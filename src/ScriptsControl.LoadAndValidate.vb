@@ -494,7 +494,7 @@ Partial Public Class ScriptsControl
                 End If
             End Try
 
-            'TAR (index=4), upper limit is 2000, 0<=x<=2000
+            'CO2 (index=4), upper limit is 2000, 0<=x<=2000
             inte = 4
             s = MyRow(inte).ToString()
             Try
@@ -514,7 +514,7 @@ Partial Public Class ScriptsControl
                 End If
             End Try
 
-            'Soil humidity (index=5), upper limit is 100, 0<=x<=100
+            'H2O (index=5), upper limit is 100, 0<=x<=100
             inte = 5
             s = MyRow(inte).ToString()
             Try
@@ -534,7 +534,7 @@ Partial Public Class ScriptsControl
                 End If
             End Try
 
-            'Soil Temp (index=6), upper limit is 49, 0<=x<=49
+            'Leaf temperature (index=6), upper limit is 49, 0<=x<=49
             inte = 6
             s = MyRow(inte).ToString()
             Try

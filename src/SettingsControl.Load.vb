@@ -5,17 +5,6 @@ Partial Public Class SettingsControl
     Inherits System.Windows.Forms.UserControl
 
 
-#Region " Windows Form Designer generated code "
-
-
-#End Region
-
-
-#Region " Member Data "
-
-
-#End Region
-
 #Region " Properties "
 
     Public Property Settings() As CirasLcsSettings
