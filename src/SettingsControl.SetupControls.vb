@@ -147,11 +147,6 @@ Partial Public Class SettingsControl
 
             mPlcInfoList.Sort()
 
-            '*****Must create a temperary descfileinfo object in order to access the name variable************
-            Dim fd2 As DescFileInfo
-            For Each fdEntry In mPlcInfoList
-                fd2 = CType(fdEntry, DescFileInfo)
-            Next
         End If
 
         '*****Sets accessory combo*******
